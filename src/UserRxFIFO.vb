@@ -134,7 +134,7 @@ Public Class UserRxFIFO
         _is_modifyed = True
     End Sub
 
-    Private Sub cmbThreshold_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbThreshold_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbThreshold.SelectedIndexChanged
         _is_modifyed = True
     End Sub
 

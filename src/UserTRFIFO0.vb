@@ -216,7 +216,7 @@ Public Class UserTRFIFO0
     End Sub
 
     ' しきい値 on/off
-    Private Sub rbtThreshold0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbtThreshold0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtThreshold0.CheckedChanged
         cmbThreshold0.Enabled = rbtThreshold0.Checked
         _is_modifyed = True
     End Sub
@@ -304,7 +304,7 @@ Public Class UserTRFIFO0
     End Sub
 
     '段数設定値
-    Private Sub cmbThreshold0_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbThreshold0_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbThreshold0.SelectedIndexChanged
         _is_modifyed = True
     End Sub
 
