@@ -214,7 +214,7 @@ Public Class UserChBaudrate
     ''' <summary>
     ''' 値変更通知処理
     ''' </summary>
-    Private Sub cmbBaudrate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBaudrate.TextChanged
+    Private Sub cmbBaudrate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBaudrate.TextChanged, cmbBaudrate.SelectedIndexChanged
         ListBaudrate()
     End Sub
     ''' <summary>
