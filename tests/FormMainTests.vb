@@ -52,10 +52,13 @@ Public Class FormMainTests
         Assert.Equal("16", Page(Of UserChBaudrate)(3, 0).lblCanClock.Text)
         Assert.False(_form.IsModifyed)
 
-        ' The clock source reaches every baud rate page; a channel out of use leaves the tree.
+        ' The clock source and the interval prescaler reach every channel; a channel out of use
+        ' leaves the tree.
         Dim globalPage As UserGlobalSetting = Page(Of UserGlobalSetting)(0)
         globalPage.rbtMainClock.Checked = True
         Assert.Equal("20", Page(Of UserChBaudrate)(3, 0).lblCanClock.Text)
+        globalPage.chkInterval.Checked = True
+        Assert.Equal("(fCLK / 2) / 1", Page(Of UserChTRSetting)(3, 2).UserTRFIFO01.cmbIntervalTimer0.Items(1))
         globalPage.chkCAN0.Checked = False
         Assert.Equal(3, _form.tvwPage.Nodes.Count)
         Assert.Equal("CAN1", _form.tvwPage.Nodes(2).Text)
