@@ -86,6 +86,13 @@ Public Class FormMain
         UserRxRule.RuleLimit = CInt(My.Resources.RX_RULE_LIMIT_PER_CH)
         UserRxRule.RuleMax = CInt(My.Resources.RX_RULE_BUF_PER_CH) * dev.ChNum
 
+        ' Mono scales the FIFO panel's contents with the font but keeps the size that
+        ' UserChTRSetting gives it, which cuts off its lower part, so it gets its own size back.
+        Dim fifoSize As Size
+        Using fifo As New UserTRFIFO0
+            fifoSize = fifo.Size
+        End Using
+
         For i As Integer = 0 To dev.ChNum - 1
             Dim baud As New UserChBaudrate
             baud.ChIndex = i
@@ -95,11 +102,7 @@ Public Class FormMain
             err.ChIndex = i
             ucError.Add(err)
             Dim tr As New UserChTRSetting
-            ' Mono scales the FIFO panel's contents with the font but keeps the size that
-            ' UserChTRSetting gives it, which cuts off its lower part, so it gets its own size back.
-            Using fifo As New UserTRFIFO0
-                tr.UserTRFIFO01.Size = fifo.Size
-            End Using
+            tr.UserTRFIFO01.Size = fifoSize
             tr.ChIndex = i
             tr.IntervalPr = ucGlobal.IntervalPr
             ucTRSetting.Add(tr)
