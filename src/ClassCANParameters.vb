@@ -46,6 +46,7 @@ Public Class ClassCANParameters
             sw.Close()
         Catch ex As Exception
             MsgBox("Can not save the setting file")
+            Return False
         End Try
 
         Return True

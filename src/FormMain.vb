@@ -219,8 +219,7 @@ Public Class FormMain
     End Sub
 
     Public Sub SaveFile(ByVal path As String)
-        GetParameters().WriteSettingFile(path)
-        IsModifyed = False
+        If GetParameters().WriteSettingFile(path) Then IsModifyed = False
     End Sub
 
     Public Sub OpenFile(ByVal path As String)

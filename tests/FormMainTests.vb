@@ -89,6 +89,18 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
+    Public Sub FailedSaveKeepsTheChangesMarked()
+        Page(Of UserGlobalSetting)(0).chkMirror.Checked = True
+        ' The message about the failed save is closed as soon as it shows.
+        Using closer As New Timer With {.Interval = 200}
+            AddHandler closer.Tick, Sub() Application.OpenForms(Application.OpenForms.Count - 1).Close()
+            closer.Start()
+            _form.SaveFile(Path.Combine(_dir, "missing", "project.xml"))
+        End Using
+        Assert.True(_form.IsModifyed)
+    End Sub
+
+    <Fact>
     Public Sub GenerateWritesTheFiles()
         _form.GenerateFiles(Path.Combine(_dir, "can_cfg.c"))
 
