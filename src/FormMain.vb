@@ -287,8 +287,11 @@ Public Class FormMain
         Dim page As Control = e.Node.Tag
         ' A channel node shows its first page.
         If page Is Nothing Then page = e.Node.Nodes(0).Tag
-        For Each other As Control In pnlPage.Controls
+        ' Showing a page is no change, though Mono's baud rate list reports its selected row then.
+        For Each other As Object In pnlPage.Controls
+            Dim modifyed As Boolean = other.IsModifyed
             other.Visible = other Is page
+            other.IsModifyed = modifyed
         Next
     End Sub
 

@@ -89,6 +89,16 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
+    Public Sub ShowingEachPageIsNoChange()
+        _form.Show()
+        For Each node As TreeNode In _form.tvwPage.Nodes(3).Nodes
+            _form.tvwPage.SelectedNode = node
+            Application.DoEvents()
+        Next
+        Assert.False(_form.IsModifyed)
+    End Sub
+
+    <Fact>
     Public Sub FailedSaveKeepsTheChangesMarked()
         Page(Of UserGlobalSetting)(0).chkMirror.Checked = True
         ' The message about the failed save is closed as soon as it shows.
