@@ -175,6 +175,10 @@ Public Class FormMain
     ''' Gathers the values of every page.
     ''' </summary>
     Public Function GetParameters() As ClassCANParameters
+        ' A toolbar click leaves the focus where it was, so the box being typed in is validated
+        ' here; Mono does not implement Validate, but validates when the focus moves.
+        Me.Validate()
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then tvwPage.Focus()
         Dim param As New ClassCANParameters
         param.Device = _device
         param.GlobalSetting = ucGlobal.Value

@@ -99,6 +99,16 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
+    Public Sub SaveTakesTheClockBeingTyped()
+        _form.Show()
+        Dim clock As TextBox = Page(Of UserGlobalSetting)(0).txtPClock
+        clock.Focus()
+        clock.Text = "8"
+        ' 500 kbit/s from 8 MHz: prescaler 1, where 16 MHz gives 2.
+        Assert.Equal(1, _form.GetParameters().ChInfo(0).Baudrate.Pr)
+    End Sub
+
+    <Fact>
     Public Sub FailedSaveKeepsTheChangesMarked()
         Page(Of UserGlobalSetting)(0).chkMirror.Checked = True
         ' The message about the failed save is closed as soon as it shows.
