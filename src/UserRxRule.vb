@@ -224,7 +224,7 @@ Public Class UserRxRule
         End If
     End Sub
 
-    Private Sub dgvRxRule_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRxRule.CellValidated
+    Private Sub dgvRxRule_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRxRule.CellValidated, dgvRxRule.CellEndEdit
         Select Case e.ColumnIndex
             Case 3      'ID
                 Dim ide As String

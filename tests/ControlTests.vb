@@ -230,6 +230,11 @@ Public Class ControlTests
         row.Cells(3).Value = "1FFFFFFF"
         row.Cells(1).Value = "Standard"
         Assert.Equal("7FF", row.Cells(3).Value)
+        ch0.dgvRxRule.CurrentCell = row.Cells(3)
+        ch0.dgvRxRule.BeginEdit(True)
+        ch0.dgvRxRule.EditingControl.Text = "FFF"
+        ch0.dgvRxRule.EndEdit()
+        Assert.Equal("7FF", row.Cells(3).Value)
         ch0.dgvRxRule.CurrentCell = row.Cells(4)
         ch0.mnuIDMaskAllOn.PerformClick()
         ch0.dgvRxRule.CurrentCell = row.Cells(10)
