@@ -306,7 +306,11 @@ Public Class FormMain
     Private Sub dgvRxRule_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
         If e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 _
                 AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
-            Dim menu As ContextMenuStrip = CType(sender, DataGridView).Columns(e.ColumnIndex).ContextMenuStrip
+            Dim grid As DataGridView = CType(sender, DataGridView)
+            ' A right click on the current cell starts editing it, and the end of that edit would
+            ' write the old text back over the menu's choice.
+            grid.EndEdit()
+            Dim menu As ContextMenuStrip = grid.Columns(e.ColumnIndex).ContextMenuStrip
             If menu IsNot Nothing Then menu.Show(Control.MousePosition)
         End If
     End Sub
