@@ -1,4 +1,6 @@
-/* r_rl78_can_drv.c : CAN driver. Writes the generated configuration into the registers. */
+/* r_rl78_can_drv.c : CAN driver. Writes the generated configuration into the registers.
+ * A plain stand-in written for this project in place of the device maker's driver, so that the
+ * generated files compile. Check it against the maker's driver before use on a device. */
 #include "[!FILEBASE].h"
 
 void R_CAN_Init(void)

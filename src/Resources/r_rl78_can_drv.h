@@ -1,5 +1,7 @@
 /* r_rl78_can_drv.h : CAN driver definitions.
- * Packs the configuration values of the generated header into register values. */
+ * Packs the configuration values of the generated header into register values.
+ * A plain stand-in written for this project in place of the device maker's driver, so that the
+ * generated files compile. Check it against the maker's driver before use on a device. */
 #ifndef R_RL78_CAN_DRV_H
 #define R_RL78_CAN_DRV_H
 

@@ -10,7 +10,6 @@
 #define CAN_GCFGL           CAN_SFR16(0xF0300U)
 #define CAN_GCFGH           CAN_SFR16(0xF0302U)
 #define CAN_GCTRL           CAN_SFR16(0xF0304U)
-#define CAN_GCTRH           CAN_SFR16(0xF0306U)
 #define CAN_C0CFGL          CAN_SFR16(0xF05A0U)
 #define CAN_C0CFGH          CAN_SFR16(0xF05A2U)
 #define CAN_C0CTRL          CAN_SFR16(0xF05A4U)
