@@ -55,10 +55,6 @@ Public Class FormMain
     ''' Builds fresh pages for the device.
     ''' </summary>
     Public Sub SetupDevice(ByVal dev As StDevice)
-        ' The old rules leave the shared count before it is reset.
-        For Each rule As UserRxRule In ucRxRule
-            rule.ClearRuleNum()
-        Next
         UserRxRule.ResetRuleNum()
         For Each page As Control In Pages()
             page.Dispose()
@@ -136,11 +132,6 @@ Public Class FormMain
     ''' Global and Receive, then a node for each channel in use.
     ''' </summary>
     Private Sub RefreshTree()
-        Dim shown As Control = Nothing
-        For Each page As Control In pnlPage.Controls
-            If page.Visible Then shown = page
-        Next
-
         tvwPage.BeginUpdate()
         tvwPage.Nodes.Clear()
         tvwPage.Nodes.Add("Global").Tag = ucGlobal
@@ -158,18 +149,8 @@ Public Class FormMain
         tvwPage.ExpandAll()
         tvwPage.EndUpdate()
 
-        tvwPage.SelectedNode = FindNode(tvwPage.Nodes, shown)
-        If tvwPage.SelectedNode Is Nothing Then tvwPage.SelectedNode = tvwPage.Nodes(0)
+        tvwPage.SelectedNode = tvwPage.Nodes(0)
     End Sub
-
-    Private Function FindNode(ByVal nodes As TreeNodeCollection, ByVal page As Control) As TreeNode
-        For Each node As TreeNode In nodes
-            If node.Tag Is page AndAlso page IsNot Nothing Then Return node
-            Dim child As TreeNode = FindNode(node.Nodes, page)
-            If child IsNot Nothing Then Return child
-        Next
-        Return Nothing
-    End Function
 
     ''' <summary>
     ''' Gathers the values of every page.
