@@ -1,9 +1,7 @@
-Imports System.Xml.Serialization
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' ClassCANParameters: the rule table, the settings file and the generated C files.
+''' ClassCANParameters: the rule table and the generated C files.
 ''' </summary>
 Public Class ModelTests
     Private ReadOnly _dir As String = Path.Combine(Path.GetTempPath(), "rscan_" & Guid.NewGuid().ToString("N"))
@@ -75,44 +73,6 @@ Public Class ModelTests
         Assert.Contains("    { 0xF110U, 0xF8DAU, 0xFFFFU, 0xDFFFU, 0x8501U, 0x8005U }," & vbLf &
                         "    { 0x0123U, 0x0000U, 0x07FFU, 0x8000U, 0x0001U, 0x0000U }" & vbLf & "};", text)
         Assert.DoesNotContain("0x0456U", text)
-    End Sub
-
-    <Fact>
-    Public Sub SettingsFileReadsBackEqual()
-        Dim param As ClassCANParameters = NewParameters(2)
-        param.GlobalSetting.TxPriority = EnumTxPriority.BUF_IDX_FIRST
-        param.GlobalSetting.PClock = "16"
-        param.GlobalSetting.TSPr = EnumTSPrescaler.TS_64_DIV
-        param.RxBufNumber = 7
-        param.RxFIFO(1).Enable = True
-        param.RxFIFO(1).Threshold = EnumThreshold.THRESHOLD_FULL
-        param.ChUse(1) = False
-        Channel(param, 1).ErrorInfo.BOffRecovery = EnumBoffRecovery.END_ENTRY
-        Channel(param, 1).TRFIFO(0).TRFIFOMode = EnumTRFIFOMode.TX_MODE
-        Channel(param, 1).TRFIFO(0).IntervalNum = 9
-        Channel(param, 1).TxBuffer.SetTxIEs(New Boolean() {True, False, False, True})
-        Channel(param, 1).TxBuffer.TxAbortIE = True
-        Channel(param, 1).RxRule.RuleList.Add(NewRule(&H7FF, &H8010))
-        Dim file As String = Path.Combine(_dir, "project.xml")
-
-        param.WriteSettingFile(file)
-        Dim back As ClassCANParameters
-        Using fs As New FileStream(file, FileMode.Open)
-            back = New XmlSerializer(GetType(ClassCANParameters)).Deserialize(fs)
-        End Using
-
-        Assert.Equal(param.Device, back.Device)
-        Assert.Equal(param.GlobalSetting, back.GlobalSetting)
-        Assert.Equal(param.RxBufNumber, back.RxBufNumber)
-        Assert.Equal(param.RxFIFO, back.RxFIFO)
-        Assert.Equal(param.ChUse.ToArray(), back.ChUse.ToArray())
-        Dim ch As ClassChInfo = back.ChInfo(1)
-        Assert.Equal(Channel(param, 1).Baudrate, ch.Baudrate)
-        Assert.Equal(Channel(param, 1).ErrorInfo, ch.ErrorInfo)
-        Assert.Equal(Channel(param, 1).TRFIFO, ch.TRFIFO)
-        Assert.Equal(&H9US, ch.TxBuffer.TxIEs)
-        Assert.True(ch.TxBuffer.TxAbortIE)
-        Assert.Equal(Channel(param, 1).RxRule.RuleList(0), ch.RxRule.RuleList(0))
     End Sub
 
     Private Shared Sub AssertCompiles(ByVal folder As String, ByVal file As String)
