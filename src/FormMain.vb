@@ -236,7 +236,7 @@ Public Class FormMain
         Using dlg As New DialogDevice
             ' Mono clears the tree's selection once the dialog has closed, so the device is read
             ' while it closes.
-            Dim dev As StDevice
+            Dim dev As StDevice = Nothing
             AddHandler dlg.FormClosing, Sub() dev = dlg.DeviceInfo
             If dlg.ShowDialog(Me) = DialogResult.OK Then SetupDevice(dev)
         End Using
