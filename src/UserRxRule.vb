@@ -135,6 +135,8 @@ Public Class UserRxRule
         btnDelete.Enabled = (dgvRxRule.Rows.Count > 0)
     End Sub
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        ' Under Mono a greyed Add keeps the focus, and the space key still clicks it.
+        If Not btnAdd.Enabled Then Exit Sub
         Dim row As New DataGridViewRow
         With dgvRxRule
             .Rows.Add(row)

@@ -218,6 +218,10 @@ Public Class ControlTests
         Assert.False(ch0.btnAdd.Enabled)
         ch1.btnAdd.PerformClick()
         Assert.False(ch1.btnAdd.Enabled)
+        ' The space key on the greyed Add, which Mono still lets click it.
+        For Each handler As String In {"OnKeyDown", "OnKeyUp"}
+            GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ch1.btnAdd, {New KeyEventArgs(Keys.Space)})
+        Next
         Assert.Equal("(Remaining 0)", ch1.lblSumRest.Text)
 
         ch0.dgvRxRule.CurrentCell = ch0.dgvRxRule.Rows(0).Cells(0)
