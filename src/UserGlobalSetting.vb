@@ -299,7 +299,7 @@ Public Class UserGlobalSetting
             If .Text = "." Then .Text = "0"
             If .Text.StartsWith(".") Then .Text = "0" + .Text
             If .Text.EndsWith(".") Then .Text = .Text.Substring(0, .Text.Length - 1)
-            If .Text = "" OrElse CType(.Text, Integer) = 0 Then .Text = "8"
+            If .Text = "" OrElse CType(.Text, Double) = 0 Then .Text = "8"
         End With
         RaiseEvent CANClockChanged(sender, e)
     End Sub

@@ -106,6 +106,11 @@ Public Class FormMainTests
         clock.Text = "8"
         ' 500 kbit/s from 8 MHz: prescaler 1, where 16 MHz gives 2.
         Assert.Equal(1, _form.GetParameters().ChInfo(0).Baudrate.Pr)
+        ' Only an empty or zero clock falls back to 8 MHz.
+        clock.Focus()
+        clock.Text = "0.5"
+        _form.GetParameters()
+        Assert.Equal("0.5", clock.Text)
     End Sub
 
     <Fact>
