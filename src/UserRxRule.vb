@@ -233,7 +233,8 @@ Public Class UserRxRule
                 Dim id As UInteger
                 With dgvRxRule.Rows(e.RowIndex).Cells
                     ide = .Item(1).Value.ToString()
-                    id = "&H" + .Item(e.ColumnIndex).Value
+                    ' The leading 0 reads a cleared cell as 0.
+                    id = "&H0" + .Item(e.ColumnIndex).Value
                     If (ide = "Standard") Then
                         ' Keeps 11 bits for a standard ID and 29 bits for an extended one, e.g.
                         ' "FFF" in a Standard row becomes "7FF".
@@ -247,7 +248,7 @@ Public Class UserRxRule
                 Dim idmask As UInteger
                 With dgvRxRule.Rows(e.RowIndex).Cells
                     ide = .Item(1).Value.ToString()
-                    idmask = "&H" + .Item(e.ColumnIndex).Value
+                    idmask = "&H0" + .Item(e.ColumnIndex).Value
                     If (ide = "Standard") Then
                         .Item(e.ColumnIndex).Value = String.Format("{0:X3}", (&H7FFUI And idmask))
                     Else

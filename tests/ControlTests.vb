@@ -239,6 +239,11 @@ Public Class ControlTests
         ch0.dgvRxRule.EditingControl.Text = "FFF"
         ch0.dgvRxRule.EndEdit()
         Assert.Equal("7FF", row.Cells(3).Value)
+        ch0.dgvRxRule.BeginEdit(True)
+        ch0.dgvRxRule.EditingControl.Text = ""
+        ch0.dgvRxRule.EndEdit()
+        Assert.Equal("000", row.Cells(3).Value)
+        row.Cells(3).Value = "7FF"
         ch0.dgvRxRule.CurrentCell = row.Cells(4)
         ch0.mnuIDMaskAllOn.PerformClick()
         ch0.dgvRxRule.CurrentCell = row.Cells(10)
