@@ -201,6 +201,8 @@ Public Class ControlTests
         Assert.Equal(fifo, page.RxFIFO1)
         Assert.False(page.UserRxFIFO1.cmbThreshold.Enabled)
         Assert.False(page.IsModifyed)
+        page.UserRxFIFO0.cmbThreshold.SelectedIndex = 2
+        Assert.True(page.IsModifyed)
     End Sub
 
     <Fact>
