@@ -341,9 +341,9 @@ Public Class UserRxRule
     End Sub
 
     Private Sub dataGridViewTextBox_KeyPress_Dec(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If (e.KeyChar < "0"c) Or ("9"c < e.KeyChar) Then
+        If (e.KeyChar = vbBack) Then
+        ElseIf (e.KeyChar < "0"c) Or ("9"c < e.KeyChar) Then
             e.Handled = True
-        ElseIf (e.KeyChar = vbBack) Then
         End If
     End Sub
     Private Sub dataGridViewTextBox_KeyPress_Hex(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
