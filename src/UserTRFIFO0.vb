@@ -33,6 +33,7 @@ Public Class UserTRFIFO0
         Set(ByVal value As UInt16)
             _interval_pr = value
             Dim myIdx As Integer
+            Dim modifyed As Boolean = _is_modifyed
             Dim cb As ComboBox = cmbIntervalTimer0
             'cmbIntervalTimer0_SelectedIndexChanged を発生させない
             myIdx = cb.SelectedIndex
@@ -46,8 +47,8 @@ Public Class UserTRFIFO0
             cb = Nothing
 
             Change_OptionEnabled()
-            ' Change_OptionEnabled marks the control modified, so the flag is cleared after it.
-            _is_modifyed = False
+            ' Change_OptionEnabled marks the control modified, so the flag is put back after it.
+            _is_modifyed = modifyed
         End Set
     End Property
 
