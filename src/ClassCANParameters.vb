@@ -38,13 +38,15 @@ Public Class ClassCANParameters
     ''' <returns></returns>
     Public Function WriteSettingFile(ByVal filename As String) As Boolean
         Dim serializer As New XmlSerializer(GetType(ClassCANParameters))
+        Dim sw As FileStream = Nothing
 
         Try
             ' FileMode.Create truncates an existing file.
-            Dim sw As New FileStream(filename, FileMode.Create)
+            sw = New FileStream(filename, FileMode.Create)
             serializer.Serialize(sw, Me)
             sw.Close()
         Catch ex As Exception
+            If sw IsNot Nothing Then sw.Close()
             MsgBox("Can not save the setting file")
             Return False
         End Try
@@ -359,6 +361,7 @@ Public Class ClassCANParameters
     ''' <remarks></remarks>
     Public Function GenerateCFile(ByVal path As String, ByVal filebase As String) As Boolean
         Dim templateText() As String
+        Dim sw As StreamWriter = Nothing
         Try
             templateText = My.Resources.TemplateConfigC.Split(New String() {vbCrLf}, StringSplitOptions.None)
             ' Splitting on CRLF leaves an empty last element after the final line break, which
@@ -366,7 +369,7 @@ Public Class ClassCANParameters
             ReDim Preserve templateText(templateText.Count - 2)
 
             ' Code page 932 is Shift-JIS; False overwrites any existing file.
-            Dim sw As New StreamWriter(path + "\" + filebase + ".c", False, Encoding.GetEncoding(932))
+            sw = New StreamWriter(path + "\" + filebase + ".c", False, Encoding.GetEncoding(932))
 
             For Each line As String In templateText
                 ' Checking for an empty line first keeps line(0) from failing on an empty string.
@@ -387,6 +390,7 @@ Public Class ClassCANParameters
             Next
             sw.Close()
         Catch ex As Exception
+            If sw IsNot Nothing Then sw.Close()
             MsgBox("Can not make the file")
         End Try
         Return True
@@ -400,11 +404,12 @@ Public Class ClassCANParameters
     ''' <remarks></remarks>
     Public Function GenerateHFile(ByVal path As String, ByVal filebase As String) As Boolean
         Dim templateText() As String
+        Dim sw As StreamWriter = Nothing
         Try
             templateText = My.Resources.TemplateConfigH.Split(New String() {vbCrLf}, StringSplitOptions.None)
             ReDim Preserve templateText(templateText.Count - 2)
 
-            Dim sw As New StreamWriter(path + "\" + filebase + ".h", False, Encoding.GetEncoding(932))
+            sw = New StreamWriter(path + "\" + filebase + ".h", False, Encoding.GetEncoding(932))
 
             For Each line As String In templateText
                 If line.Length = 0 Then 'nothing data
@@ -419,6 +424,7 @@ Public Class ClassCANParameters
             Next
             sw.Close()
         Catch ex As Exception
+            If sw IsNot Nothing Then sw.Close()
             MsgBox("Can not make the file")
         End Try
         Return True
