@@ -71,10 +71,10 @@ Public Class UserRxRule
                 ' checked.
                 rowValue.DLCCheck = CByte(CType(row.Cells(5), DataGridViewComboBoxCell).Items.IndexOf(row.Cells(5).Value))
                 rowValue.MirrorEnable = CBool(row.Cells(6).Value)
-                rowValue.RxLabel = "&H" + row.Cells(7).Value
+                rowValue.RxLabel = "&H0" + row.Cells(7).Value
                 ' Cell indices follow the designer's column order; the stored area comes from
                 ' column 10 (clmFIFO), not from the hidden combo column 11.
-                rowValue.StoredArea = "&H" + row.Cells(10).Value
+                rowValue.StoredArea = "&H0" + row.Cells(10).Value
                 tmp.RuleList.Add(rowValue)
             Next
             Return tmp
@@ -389,7 +389,7 @@ Public Class UserRxRule
     Private Sub mnuBuffer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRxBuffer.Click, mnuRxBufferAndRxFIFO0.Click, mnuRxBufferAndRxFIFO1.Click, mnuRxBufferAndTRFIFO0.Click
         Dim dlg As DialogRxBuffer = New DialogRxBuffer
         dlg.Location = Control.MousePosition
-        Dim cell_val As UInt16 = "&H" + dgvRxRule.SelectedCells.Item(0).Value
+        Dim cell_val As UInt16 = "&H0" + dgvRxRule.SelectedCells.Item(0).Value
         If (&H8000 <= cell_val) Then
             ' The RxBuffer flag is &H8000 and the buffer number sits in the next byte, e.g. "8502"
             ' gives (&H8502 - &H8000) >> 8 = 5, which preselects buffer 5 in the dialog.

@@ -241,9 +241,13 @@ Public Class ControlTests
         ch0.dgvRxRule.EditingControl.Text = "FFF"
         ch0.dgvRxRule.EndEdit()
         Assert.Equal("7FF", row.Cells(3).Value)
-        ch0.dgvRxRule.BeginEdit(True)
-        ch0.dgvRxRule.EditingControl.Text = ""
-        ch0.dgvRxRule.EndEdit()
+        ' A cleared ID or Rx Label reads as 0.
+        For Each column As Integer In {3, 7}
+            ch0.dgvRxRule.CurrentCell = row.Cells(column)
+            ch0.dgvRxRule.BeginEdit(True)
+            ch0.dgvRxRule.EditingControl.Text = ""
+            ch0.dgvRxRule.EndEdit()
+        Next
         Assert.Equal("000", row.Cells(3).Value)
         row.Cells(3).Value = "7FF"
         ch0.dgvRxRule.CurrentCell = row.Cells(4)
@@ -260,5 +264,6 @@ Public Class ControlTests
         Assert.Equal(&H7FFUI, rule.IDMask)
         Assert.Equal(8, rule.DLCCheck)
         Assert.Equal(&H12US, rule.StoredArea)
+        Assert.Equal(0, rule.RxLabel)
     End Sub
 End Class
