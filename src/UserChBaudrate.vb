@@ -40,7 +40,6 @@ Public Class UserChBaudrate
     Public Property Value() As StChBaudrate
         Get
             Dim baud As StChBaudrate
-            Dim sel_idx As Integer
             Dim bVisible As Boolean
 
             baud.Baudrate = cmbBaudrate.Text

@@ -1,4 +1,3 @@
-Imports RS_CAN_Configurator.Configurator
 Public Class UserRxRule
     ''' <summary>
     ''' Shared by every channel panel, so the total and both limits cover all channels together.
