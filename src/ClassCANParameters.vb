@@ -332,12 +332,11 @@ Public Class ClassCANParameters
                     End If
                 Case "[!TRFIFO0_MODE]" 'trfifo 0
                     replaceText = "NOUSE"
-                    ' Brackets are needed because CStr is a Visual Basic keyword.
-                    Dim [cStr] As StTRFIFO = DirectCast(Me.ChInfo(0), ClassChInfo).TRFIFO(0)
-                    If [cStr].Enable Then
-                        If [cStr].TRFIFOMode = EnumTRFIFOMode.TX_MODE Then
+                    Dim curTRFifo As StTRFIFO = DirectCast(Me.ChInfo(0), ClassChInfo).TRFIFO(0)
+                    If curTRFifo.Enable Then
+                        If curTRFifo.TRFIFOMode = EnumTRFIFOMode.TX_MODE Then
                             replaceText = "USE_TX_MODE"
-                        ElseIf [cStr].TRFIFOMode = EnumTRFIFOMode.RX_MODE Then
+                        ElseIf curTRFifo.TRFIFOMode = EnumTRFIFOMode.RX_MODE Then
                             replaceText = "USE_RX_MODE"
                         End If
                     End If
