@@ -175,27 +175,26 @@ Public Class ClassCANParameters
                 Dim trfifo As StTRFIFO() = cInfo.TRFIFO
 
                 ' Only the first TRFIFO of channel 0 is generated.
-                Dim cnt As Integer = 0
-                If trfifo(cnt).Enable Then
+                If trfifo(0).Enable Then
                     sw.Write("    CAN_CFG_TRFIFO_")
-                    If (trfifo(cnt).TRFIFOMode = EnumTRFIFOMode.RX_MODE) Then
-                        sw.Write("RXL(CAN_FIFO_{0}, ", [Enum].GetName(GetType(EnumStageNumber), trfifo(cnt).StageNumber))
-                        sw.WriteLine("CAN_{0}, \", [Enum].GetName(GetType(EnumEnable), CByte(trfifo(cnt).RxIE)))
+                    If (trfifo(0).TRFIFOMode = EnumTRFIFOMode.RX_MODE) Then
+                        sw.Write("RXL(CAN_FIFO_{0}, ", [Enum].GetName(GetType(EnumStageNumber), trfifo(0).StageNumber))
+                        sw.WriteLine("CAN_{0}, \", [Enum].GetName(GetType(EnumEnable), CByte(trfifo(0).RxIE)))
                         ' 23 columns is the width of "    CAN_CFG_TRFIFO_RXL(", so the
                         ' continuation lines up under the first argument.
                         sw.Write("".PadRight(23))
-                        sw.Write("CAN_FIFO_INT_{0}, ", [Enum].GetName(GetType(EnumFIFOIntMode), trfifo(cnt).TxRxIntMode))
-                        If trfifo(cnt).TxRxIntMode = EnumFIFOIntMode.THRESHOLD Then
-                            sw.WriteLine("CAN_FIFO_{0})", [Enum].GetName(GetType(EnumThreshold), trfifo(cnt).Threshold))
+                        sw.Write("CAN_FIFO_INT_{0}, ", [Enum].GetName(GetType(EnumFIFOIntMode), trfifo(0).TxRxIntMode))
+                        If trfifo(0).TxRxIntMode = EnumFIFOIntMode.THRESHOLD Then
+                            sw.WriteLine("CAN_FIFO_{0})", [Enum].GetName(GetType(EnumThreshold), trfifo(0).Threshold))
                         Else
                             sw.WriteLine("CAN_FIFO_THRESHOLD_1_8)")
                         End If
-                    ElseIf trfifo(cnt).TRFIFOMode = EnumTRFIFOMode.TX_MODE Then
-                        sw.Write("TXL(CAN_FIFO_{0}, ", [Enum].GetName(GetType(EnumStageNumber), trfifo(cnt).StageNumber))
-                        sw.WriteLine("CAN_{0}, \", [Enum].GetName(GetType(EnumEnable), CByte(trfifo(cnt).TxIE)))
+                    ElseIf trfifo(0).TRFIFOMode = EnumTRFIFOMode.TX_MODE Then
+                        sw.Write("TXL(CAN_FIFO_{0}, ", [Enum].GetName(GetType(EnumStageNumber), trfifo(0).StageNumber))
+                        sw.WriteLine("CAN_{0}, \", [Enum].GetName(GetType(EnumEnable), CByte(trfifo(0).TxIE)))
                         sw.Write("".PadRight(23))
                         ' The TX form takes no threshold argument.
-                        sw.WriteLine("CAN_FIFO_INT_{0})", [Enum].GetName(GetType(EnumFIFOIntMode), trfifo(cnt).TxRxIntMode))
+                        sw.WriteLine("CAN_FIFO_INT_{0})", [Enum].GetName(GetType(EnumFIFOIntMode), trfifo(0).TxRxIntMode))
                     End If
                 Else
                     sw.WriteLine("    0x0000U")
@@ -207,15 +206,14 @@ Public Class ClassCANParameters
                 Dim cInfo As ClassChInfo = DirectCast(ChInfo(0), ClassChInfo)
                 Dim trfifo As StTRFIFO() = cInfo.TRFIFO
 
-                Dim cnt As Integer = 0
-                If trfifo(cnt).Enable Then
-                    If (trfifo(cnt).TRFIFOMode = EnumTRFIFOMode.RX_MODE) Then
+                If trfifo(0).Enable Then
+                    If (trfifo(0).TRFIFOMode = EnumTRFIFOMode.RX_MODE) Then
                         sw.WriteLine("    CAN_CFG_TRFIFO_RXH")
-                    ElseIf trfifo(cnt).TRFIFOMode = EnumTRFIFOMode.TX_MODE Then
+                    ElseIf trfifo(0).TRFIFOMode = EnumTRFIFOMode.TX_MODE Then
                         sw.Write("    CAN_CFG_TRFIFO_TXH(")
-                        sw.Write("CAN_TX_BUFFER_{0}, ", trfifo(cnt).TxBuf)
-                        If trfifo(cnt).IntervalEnable Then
-                            sw.Write("CAN_IT_{0}, {1}U)", [Enum].GetName(GetType(EnumIntervalClock), trfifo(cnt).IntervalClock), trfifo(cnt).IntervalNum)
+                        sw.Write("CAN_TX_BUFFER_{0}, ", trfifo(0).TxBuf)
+                        If trfifo(0).IntervalEnable Then
+                            sw.Write("CAN_IT_{0}, {1}U)", [Enum].GetName(GetType(EnumIntervalClock), trfifo(0).IntervalClock), trfifo(0).IntervalNum)
                         Else
                             ' With interval transmission off, clock and count are both written as
                             ' 0.
