@@ -84,7 +84,7 @@ Public Class UserTRFIFO0
         End Get
         Set(ByVal value As StTRFIFO)
             '変更通知を待避
-            Dim myMode As Boolean = _is_modifyed
+            Dim myChanged As Boolean = _is_modifyed
 
             ' Each assignment below fires a change handler that sets the modified flag, so the
             ' saved flag is restored at the end.
@@ -125,7 +125,7 @@ Public Class UserTRFIFO0
             Else
                 nudIntervalTimer0.Value = nudIntervalTimer0.Minimum
             End If
-            _is_modifyed = myMode
+            _is_modifyed = myChanged
         End Set
     End Property
 
