@@ -27,14 +27,14 @@ Partial Class UserTxBuffer
         Me.chkAbort = New System.Windows.Forms.CheckBox
         Me.btnAllOff = New System.Windows.Forms.Button
         Me.btnAllOn = New System.Windows.Forms.Button
-        Me.pntTxBuf = New System.Windows.Forms.Panel
+        Me.pnlTxBuf = New System.Windows.Forms.Panel
         Me.chkTxBuf3 = New System.Windows.Forms.CheckBox
         Me.chkTxBuf2 = New System.Windows.Forms.CheckBox
         Me.chkTxBuf1 = New System.Windows.Forms.CheckBox
         Me.chkTxBuf0 = New System.Windows.Forms.CheckBox
         Me.lblTxBuf = New System.Windows.Forms.Label
         Me.GroupBox1.SuspendLayout()
-        Me.pntTxBuf.SuspendLayout()
+        Me.pnlTxBuf.SuspendLayout()
         Me.SuspendLayout()
         '
         'GroupBox1
@@ -42,7 +42,7 @@ Partial Class UserTxBuffer
         Me.GroupBox1.Controls.Add(Me.chkAbort)
         Me.GroupBox1.Controls.Add(Me.btnAllOff)
         Me.GroupBox1.Controls.Add(Me.btnAllOn)
-        Me.GroupBox1.Controls.Add(Me.pntTxBuf)
+        Me.GroupBox1.Controls.Add(Me.pnlTxBuf)
         Me.GroupBox1.Controls.Add(Me.lblTxBuf)
         resources.ApplyResources(Me.GroupBox1, "GroupBox1")
         Me.GroupBox1.Name = "GroupBox1"
@@ -67,14 +67,14 @@ Partial Class UserTxBuffer
         Me.btnAllOn.Name = "btnAllOn"
         Me.btnAllOn.UseVisualStyleBackColor = True
         '
-        'pntTxBuf
+        'pnlTxBuf
         '
-        Me.pntTxBuf.Controls.Add(Me.chkTxBuf3)
-        Me.pntTxBuf.Controls.Add(Me.chkTxBuf2)
-        Me.pntTxBuf.Controls.Add(Me.chkTxBuf1)
-        Me.pntTxBuf.Controls.Add(Me.chkTxBuf0)
-        resources.ApplyResources(Me.pntTxBuf, "pntTxBuf")
-        Me.pntTxBuf.Name = "pntTxBuf"
+        Me.pnlTxBuf.Controls.Add(Me.chkTxBuf3)
+        Me.pnlTxBuf.Controls.Add(Me.chkTxBuf2)
+        Me.pnlTxBuf.Controls.Add(Me.chkTxBuf1)
+        Me.pnlTxBuf.Controls.Add(Me.chkTxBuf0)
+        resources.ApplyResources(Me.pnlTxBuf, "pnlTxBuf")
+        Me.pnlTxBuf.Name = "pnlTxBuf"
         '
         'chkTxBuf3
         '
@@ -114,15 +114,15 @@ Partial Class UserTxBuffer
         Me.Name = "UserTxBuffer"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
-        Me.pntTxBuf.ResumeLayout(False)
-        Me.pntTxBuf.PerformLayout()
+        Me.pnlTxBuf.ResumeLayout(False)
+        Me.pnlTxBuf.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents lblTxBuf As System.Windows.Forms.Label
     Protected WithEvents btnAllOff As System.Windows.Forms.Button
     Protected WithEvents btnAllOn As System.Windows.Forms.Button
-    Protected WithEvents pntTxBuf As System.Windows.Forms.Panel
+    Protected WithEvents pnlTxBuf As System.Windows.Forms.Panel
     Protected WithEvents chkTxBuf3 As System.Windows.Forms.CheckBox
     Protected WithEvents chkTxBuf2 As System.Windows.Forms.CheckBox
     Protected WithEvents chkTxBuf1 As System.Windows.Forms.CheckBox

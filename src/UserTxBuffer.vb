@@ -12,8 +12,8 @@ Public Class UserTxBuffer
     Public Sub Set_UseTxBufIE(ByVal index As Byte, ByVal enable As Boolean)
         Dim tx_buf_index As String = index.ToString
 
-        For i As Integer = 0 To Me.pntTxBuf.Controls.Count - 1
-            Dim chkTxBuf As CheckBox = Me.pntTxBuf.Controls(i)
+        For i As Integer = 0 To Me.pnlTxBuf.Controls.Count - 1
+            Dim chkTxBuf As CheckBox = Me.pnlTxBuf.Controls(i)
             If chkTxBuf.Text = tx_buf_index Then
                 chkTxBuf.Enabled = enable
                 Exit For
@@ -46,8 +46,8 @@ Public Class UserTxBuffer
         Get
             Dim tx_buf As New ClassTxBuffer
             Dim val_array(15) As Boolean
-            For i As Integer = 0 To Me.pntTxBuf.Controls.Count - 1
-                Dim chkTxBuf As CheckBox = Me.pntTxBuf.Controls.Item(i)
+            For i As Integer = 0 To Me.pnlTxBuf.Controls.Count - 1
+                Dim chkTxBuf As CheckBox = Me.pnlTxBuf.Controls.Item(i)
                 ' Box text must be a whole number from 0 to 15, or this throws. Buffers without a
                 ' box stay False.
                 val_array(CInt(chkTxBuf.Text)) = chkTxBuf.Checked
@@ -59,8 +59,8 @@ Public Class UserTxBuffer
             Value = tx_buf
         End Get
         Set(ByVal value As ClassTxBuffer)
-            For i As Integer = 0 To Me.pntTxBuf.Controls.Count - 1
-                Dim chkTxBuf As CheckBox = Me.pntTxBuf.Controls.Item(i)
+            For i As Integer = 0 To Me.pnlTxBuf.Controls.Count - 1
+                Dim chkTxBuf As CheckBox = Me.pnlTxBuf.Controls.Item(i)
                 chkTxBuf.Checked = value.GetTxIE(CInt(chkTxBuf.Text))
                 chkTxBuf = Nothing
             Next
@@ -74,8 +74,8 @@ Public Class UserTxBuffer
 
 #Region "Private function"
     Private Sub Set_TxBufIE(ByVal enable As Boolean)
-        For i As Integer = 0 To Me.pntTxBuf.Controls.Count - 1
-            Dim chkTxBuf As CheckBox = Me.pntTxBuf.Controls.Item(i)
+        For i As Integer = 0 To Me.pnlTxBuf.Controls.Count - 1
+            Dim chkTxBuf As CheckBox = Me.pnlTxBuf.Controls.Item(i)
             chkTxBuf.Checked = enable
         Next
 
