@@ -37,8 +37,8 @@ Public Class UserTxBuffer
             _ch_idx = value
             ' The "#i" placeholder is replaced in place, so only the first index set reaches the
             ' label and check box text.
-            lblTxBuf.Text = lblTxBuf.Text.ToString.Replace("#i", _ch_idx.ToString)
-            chkAbort.Text = chkAbort.Text.ToString.Replace("#i", _ch_idx.ToString)
+            lblTxBuf.Text = lblTxBuf.Text.Replace("#i", _ch_idx.ToString)
+            chkAbort.Text = chkAbort.Text.Replace("#i", _ch_idx.ToString)
         End Set
     End Property
 
