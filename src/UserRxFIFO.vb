@@ -24,9 +24,9 @@ Public Class UserRxFIFO
     Public WriteOnly Property RxBufferMax() As Byte
         Set(ByVal value As Byte)
             cmbStageNumber.Items.Clear()
-            Dim names As String
-            For Each names In [Enum].GetNames(GetType(EnumStageNumber))
-                Dim v As Byte = CByte(names.Replace("DEPTH_", ""))
+            Dim depthName As String
+            For Each depthName In [Enum].GetNames(GetType(EnumStageNumber))
+                Dim v As Byte = CByte(depthName.Replace("DEPTH_", ""))
                 If v = 0 Then Continue For
                 ' Exit For relies on GetNames returning names in ascending value order.
                 If v > value Then Exit For
