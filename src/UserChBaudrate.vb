@@ -88,6 +88,9 @@ Public Class UserChBaudrate
                             (value.TSEG2 = CByte(.SubItems(4).Text)) And
                             (value.SJW = CByte(.SubItems(6).Text)) Then
                             ' Selecting raises SelectedIndexChanged, which sets the modified flag.
+                            ' The first row, selected by ListBaudrate, is cleared first, as a list
+                            ' without its handle yet keeps both.
+                            lvwBaudrate.Items.Item(0).Selected = False
                             .Selected = True
                             _select_idx = i
                             Exit For

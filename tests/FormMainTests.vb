@@ -67,6 +67,8 @@ Public Class FormMainTests
 
     <Fact>
     Public Sub SaveThenOpenGivesTheValuesBack()
+        _form.Show()
+        _form.tvwPage.SelectedNode = _form.tvwPage.Nodes(3).Nodes(0)
         Page(Of UserGlobalSetting)(0).chkMirror.Checked = True
         Page(Of UserRxSetting)(1).UserRxFIFO1.chkRxFIFO.Checked = True
         Dim baud As UserChBaudrate = Page(Of UserChBaudrate)(3, 0)
@@ -81,10 +83,14 @@ Public Class FormMainTests
         _form.SaveFile(file)
         Assert.False(_form.IsModifyed)
         Using opened As New FormMain
+            opened.Show()
             opened.OpenFile(file)
             Assert.Equal(saved, ToXml(opened.GetParameters()))
             Assert.Equal(_form.Text, opened.Text)
             Assert.False(opened.IsModifyed)
+            ' CAN1's timing, the fourth row, stays the only one chosen once its page is shown.
+            opened.tvwPage.SelectedNode = opened.tvwPage.Nodes(3).Nodes(0)
+            Assert.Equal(saved, ToXml(opened.GetParameters()))
         End Using
     End Sub
 
